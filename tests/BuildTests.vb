@@ -1,11 +1,4 @@
-Imports System.Drawing
-Imports System.Reflection
-
 Public Class BuildTests
-    Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
-    End Sub
-
     Private Shared Sub Click(ByVal f As FormSqlWithMouse, ByVal slot As Short, ByVal column As String)
         f.lstKoumoku(slot).SelectedItem = column
     End Sub

@@ -1,5 +1,4 @@
 Imports System.Data.Odbc
-Imports System.Reflection
 
 Public Class ExecTests
     Private Const INCOMPLETE As String = "ＳＱＬ文が不完全のため、実行できません。"
@@ -120,14 +119,13 @@ Public Class ExecTests
     Sub ToolbarAndEnterRunTheStatement()
         Using f = Shown()
             Connect(f)
-            Dim press = GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance)
             f.txtSql.Text = "SELECT 1"
-            press.Invoke(f.ToolBar1, {New ToolBarButtonClickEventArgs(f.tbbExec)})
+            Raise(f.ToolBar1, "OnButtonClick", New ToolBarButtonClickEventArgs(f.tbbExec))
             Assert.Equal("検索結果", f.DataGrid1.CaptionText)
             f.txtSql.Text = "UPDATE sqlwm.shohin SET tanka = tanka WHERE false"
-            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+            Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal("SQL文実行完了", f.DataGrid1.CaptionText)
-            press.Invoke(f.ToolBar1, {New ToolBarButtonClickEventArgs(f.tbbExit)})
+            Raise(f.ToolBar1, "OnButtonClick", New ToolBarButtonClickEventArgs(f.tbbExit))
             Assert.True(f.IsDisposed)
         End Using
     End Sub

@@ -5,9 +5,17 @@ Imports System.Reflection
 ''' menuConn_Click would set it from the driver's name.
 ''' </summary>
 Public Class SetSqlTests
+    ''' <summary>
+    ''' The main form, shown, with dbKind set as menuConn_Click sets it.
+    ''' </summary>
+    Private Shared Function ShownAs(ByVal kind As Integer) As FormSqlWithMouse
+        Dim f = Shown()
+        GetType(FormSqlWithMouse).GetField("dbKind", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, kind)
+        Return f
+    End Function
+
     Private Shared Function Built(ByVal kind As Integer, ByVal limit As String, Optional ByVal where As String = "") As String
-        Using f = Shown()
-            GetType(FormSqlWithMouse).GetField("dbKind", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, kind)
+        Using f = ShownAs(kind)
             f.lstSelect.Items.AddRange({"a.x", "b.y"})
             f.lstFrom.Items.AddRange({"s.t a", "s.u b"})
             f.lstOrder.Items.Add("a.x")
@@ -40,8 +48,7 @@ Public Class SetSqlTests
 
     <Fact>
     Sub WhereGroupByAndDesc()
-        Using f = Shown()
-            GetType(FormSqlWithMouse).GetField("dbKind", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 4)
+        Using f = ShownAs(4)
             f.lstSelect.Items.AddRange({"a.x", "SUM(a.y) AS yの合計"})
             f.lstFrom.Items.Add("s.t a")
             f.lstGroup.Items.AddRange({"a.x", "a.z"})
@@ -54,8 +61,7 @@ Public Class SetSqlTests
 
     <Fact>
     Sub NoSelectItemOrNoTableBuildsNothing()
-        Using f = Shown()
-            GetType(FormSqlWithMouse).GetField("dbKind", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 4)
+        Using f = ShownAs(4)
             f.txtSql.Text = "before"
             f.lstFrom.Items.Add("s.t a")
             f.SetSQL()

@@ -70,6 +70,13 @@ Module Ui
         Return result.ToArray()
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event through its protected On... method, as Windows Forms does.
+    ''' </summary>
+    Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
     Function Shown() As FormSqlWithMouse
         Dim f As New FormSqlWithMouse
         f.Show()
