@@ -134,7 +134,7 @@ Friend Class FormSqlWithMouse
             ' the wait at 20 seconds.
             adapter = New OdbcDataAdapter(sqlstr, strConn)
             adapter.SelectCommand.CommandTimeout = 20
-            ds = New DataSet
+            Dim ds As New DataSet
             adapter.Fill(ds, "項目一覧")
             dt = ds.Tables("項目一覧")
 
@@ -508,6 +508,7 @@ bye:
     Private Sub lstKoumoku_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstKoumoku.SelectedIndexChanged
         Dim intIndex As Short = lstKoumoku.GetIndex(eventSender)
         Dim insstr As String
+        If lstKoumoku(intIndex).SelectedIndex = -1 Then Exit Sub
 
         ' Items 0 and 1 are the "*" and "count(*)" entries and are used without an alias. Every
         ' other item gets the letter of its table slot, a, b or c, matching the FROM list.
@@ -688,6 +689,7 @@ bye:
 
         ds = New DataSet
         adapter.Fill(ds, "テーブル一覧")
+        conn.Close()
         dt = ds.Tables("テーブル一覧")
 
         Dim dr As DataRow
@@ -859,6 +861,7 @@ bye:
         Exit Sub
 
 bye:
+        If Not conn Is Nothing Then conn.Close()
         MsgBox("ＳＱＬ文が不完全のため、実行できません。", vbExclamation)
         System.Windows.Forms.Cursor.Current = Cursors.Default
         FormSqlExec.DefInstance.Hide()
@@ -930,8 +933,7 @@ bye:
 
     Private Sub menuUpd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUpd.Click
         ' Moving focus off the grid ends the current cell edit, so the value reaches ds before
-        ' Update. ds must still hold the "結果" table from the last SELECT, since loading a table's
-        ' columns replaces ds.
+        ' Update. ds holds the "結果" table from the last SELECT.
         ToolBar1.Focus()
         adapter1.Update(ds, "結果")
         ToolBar1.Buttons(4).Enabled = False

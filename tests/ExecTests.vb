@@ -101,6 +101,8 @@ Public Class ExecTests
             Connect(f)
             f.txtSql.Text = "SELECT * FROM sqlwm.uriage ORDER BY uriage_id"
             f.menuExec.PerformClick()
+            ' Loading a table's columns while the result is shown must leave the result to update.
+            f.cmbTable(0).SelectedItem = "shohin"
             Assert.False(f.menuUpd.Enabled)
             f.DataGrid1.Focus()
             Assert.True(f.menuUpd.Enabled)
@@ -108,7 +110,7 @@ Public Class ExecTests
 
             Dim value = New Random().Next(1000, 9999)
             f.DataGrid1.CurrentCell = New DataGridCell(3, 4)
-            Dim cell = f.DataGrid1.Controls.Cast(Of Control).Single(Function(c) c.Visible)
+            Dim cell = f.DataGrid1.Controls.OfType(Of TextBox).Single(Function(c) c.Visible)
             cell.Text = value
             f.menuUpd.PerformClick()
             Assert.Equal(value, Query("SELECT suryo FROM sqlwm.uriage WHERE uriage_id = 4"))
