@@ -623,6 +623,7 @@ bye:
     Private Sub menuConn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuConn.Click
         Dim connfrm As New FormConn
         Dim ret As System.Windows.Forms.DialogResult
+        On Error GoTo bye
 
         ret = connfrm.ShowDialog()
         connfrm.Dispose()
@@ -711,7 +712,10 @@ bye:
 
         ' SetCont treats any nonzero mode as connected, since False converts to 0.
         SetCont(1)
+        Exit Sub
 
+bye:
+        MsgBox("データベースに接続できませんでした。", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub menuDisconn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuDisconn.Click
@@ -932,11 +936,16 @@ bye:
     End Sub
 
     Private Sub menuUpd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUpd.Click
+        On Error GoTo bye
         ' Moving focus off the grid ends the current cell edit, so the value reaches ds before
         ' Update. ds holds the "結果" table from the last SELECT.
         ToolBar1.Focus()
         adapter1.Update(ds, "結果")
         ToolBar1.Buttons(4).Enabled = False
+        Exit Sub
+
+bye:
+        MsgBox("更新できませんでした。", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub dbview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

@@ -26,8 +26,10 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
-    Sub DriverUnderItsDebianNameIsRefused()
+    Sub MissingDsnOrDriverUnderItsDebianNameIsRefused()
         Using f = Shown()
+            Assert.Equal("データベースに接続できませんでした。", Message(Sub() Connect(f, "nosuch")))
+            Assert.True(f.menuConn.Enabled)
             Dim text = Message(Sub() Connect(f, "sqlwm_plain"))
             Assert.Equal("データベースの種別が不明です。", text)
             Assert.Equal("マウスでSQL", f.Text)

@@ -114,6 +114,14 @@ Public Class ExecTests
             cell.Text = value
             f.menuUpd.PerformClick()
             Assert.Equal(value, Query("SELECT suryo FROM sqlwm.uriage WHERE uriage_id = 4"))
+
+            ' A join gives the builder no single table to write to.
+            f.txtSql.Text = "SELECT * FROM sqlwm.uriage a, sqlwm.shohin b"
+            f.menuExec.PerformClick()
+            f.DataGrid1.Focus()
+            f.DataGrid1.CurrentCell = New DataGridCell(0, 4)
+            f.DataGrid1.Controls.OfType(Of TextBox).Single(Function(c) c.Visible).Text = value + 1
+            Assert.Equal("更新できませんでした。", Message(Sub() f.menuUpd.PerformClick()))
         End Using
     End Sub
 
