@@ -10,6 +10,14 @@ Public Class ExecTests
         End Using
     End Function
 
+    ''' <summary>
+    ''' Types into a cell through the grid's cell editor, as a user does.
+    ''' </summary>
+    Private Shared Sub Edit(ByVal f As FormSqlWithMouse, ByVal row As Integer, ByVal column As Integer, ByVal text As String)
+        f.DataGrid1.CurrentCell = New DataGridCell(row, column)
+        f.DataGrid1.Controls.OfType(Of TextBox).Single(Function(c) c.Visible).Text = text
+    End Sub
+
     Private Shared Function Run(ByVal f As FormSqlWithMouse, ByVal sql As String) As String
         f.txtSql.Text = sql
         Return Message(Sub() f.menuExec.PerformClick())
@@ -109,9 +117,7 @@ Public Class ExecTests
             Assert.True(f.ToolBar1.Buttons(4).Enabled)
 
             Dim value = New Random().Next(1000, 9999)
-            f.DataGrid1.CurrentCell = New DataGridCell(3, 4)
-            Dim cell = f.DataGrid1.Controls.OfType(Of TextBox).Single(Function(c) c.Visible)
-            cell.Text = value
+            Edit(f, 3, 4, value)
             f.menuUpd.PerformClick()
             Assert.Equal(value, Query("SELECT suryo FROM sqlwm.uriage WHERE uriage_id = 4"))
 
@@ -119,8 +125,7 @@ Public Class ExecTests
             f.txtSql.Text = "SELECT * FROM sqlwm.uriage a, sqlwm.shohin b"
             f.menuExec.PerformClick()
             f.DataGrid1.Focus()
-            f.DataGrid1.CurrentCell = New DataGridCell(0, 4)
-            f.DataGrid1.Controls.OfType(Of TextBox).Single(Function(c) c.Visible).Text = value + 1
+            Edit(f, 0, 4, value + 1)
             Assert.Equal("更新できませんでした。", Message(Sub() f.menuUpd.PerformClick()))
         End Using
     End Sub
