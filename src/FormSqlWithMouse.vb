@@ -607,9 +607,7 @@ bye:
     Private Sub DataGrid1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Enter
         If DataGrid1.VisibleRowCount < 1 Then Return
         menuUpd.Enabled = True
-        ' Buttons(4) is tbbUpd. Toolbar indexes count the separators, so adding or moving a button
-        ' shifts them.
-        ToolBar1.Buttons(4).Enabled = True
+        tbbUpd.Enabled = True
     End Sub
 
     Private Sub Label11_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.DoubleClick
@@ -844,7 +842,7 @@ bye:
             DataGrid1.SetDataBinding(ds, "結果")
             DataGrid1.Visible = True
             DataGrid1.CaptionText = "検索結果"
-            ToolBar1.Buttons(4).Enabled = False
+            tbbUpd.Enabled = False
         Else
             conn = New OdbcConnection(strConn)
             com = New OdbcCommand(sqlstr, conn)
@@ -857,7 +855,7 @@ bye:
             DataGrid1.DataSource = Nothing
             DataGrid1.CaptionText = "SQL文実行完了"
             DataGrid1.Visible = True
-            ToolBar1.Buttons(4).Enabled = False
+            tbbUpd.Enabled = False
         End If
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -905,16 +903,14 @@ bye:
             menuCreat.Enabled = False
             menuClear.Enabled = False
 
-            ' Index 0 is exit, 1 connect, 2 disconnect, 4 update, 6 edit, 7 run, 8 rebuild and 9
-            ' clear. Indexes 3, 5 and 10 are separators.
-            ToolBar1.Buttons(0).Enabled = True
-            ToolBar1.Buttons(1).Enabled = True
-            ToolBar1.Buttons(2).Enabled = False
-            ToolBar1.Buttons(4).Enabled = False
-            ToolBar1.Buttons(6).Enabled = False
-            ToolBar1.Buttons(7).Enabled = False
-            ToolBar1.Buttons(8).Enabled = False
-            ToolBar1.Buttons(9).Enabled = False
+            tbbExit.Enabled = True
+            tbbConn.Enabled = True
+            tbbDisconn.Enabled = False
+            tbbUpd.Enabled = False
+            tbbEdit.Enabled = False
+            tbbExec.Enabled = False
+            tbbCreat.Enabled = False
+            tbbClear.Enabled = False
         Else
             menuConn.Enabled = False
             menuDisconn.Enabled = True
@@ -924,14 +920,14 @@ bye:
             menuCreat.Enabled = True
             menuClear.Enabled = True
 
-            ToolBar1.Buttons(0).Enabled = True
-            ToolBar1.Buttons(1).Enabled = False
-            ToolBar1.Buttons(2).Enabled = True
-            ToolBar1.Buttons(4).Enabled = False
-            ToolBar1.Buttons(6).Enabled = True
-            ToolBar1.Buttons(7).Enabled = True
-            ToolBar1.Buttons(8).Enabled = True
-            ToolBar1.Buttons(9).Enabled = True
+            tbbExit.Enabled = True
+            tbbConn.Enabled = False
+            tbbDisconn.Enabled = True
+            tbbUpd.Enabled = False
+            tbbEdit.Enabled = True
+            tbbExec.Enabled = True
+            tbbCreat.Enabled = True
+            tbbClear.Enabled = True
         End If
     End Sub
 
@@ -941,7 +937,7 @@ bye:
         ' Update. ds holds the "結果" table from the last SELECT.
         ToolBar1.Focus()
         adapter1.Update(ds, "結果")
-        ToolBar1.Buttons(4).Enabled = False
+        tbbUpd.Enabled = False
         Exit Sub
 
 bye:

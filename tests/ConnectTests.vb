@@ -11,7 +11,7 @@ Public Class ConnectTests
                 Assert.Equal({"", "shohin", "tokuisaki", "uriage"}, tables)
             Next
             Assert.True(f.menuDisconn.Enabled)
-            Assert.True(f.ToolBar1.Buttons(2).Enabled)
+            Assert.True(f.tbbDisconn.Enabled)
             Assert.False(f.menuConn.Enabled)
         End Using
     End Sub

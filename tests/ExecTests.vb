@@ -114,7 +114,7 @@ Public Class ExecTests
             Assert.False(f.menuUpd.Enabled)
             f.DataGrid1.Focus()
             Assert.True(f.menuUpd.Enabled)
-            Assert.True(f.ToolBar1.Buttons(4).Enabled)
+            Assert.True(f.tbbUpd.Enabled)
 
             Dim value = New Random().Next(1000, 9999)
             Edit(f, 3, 4, value)
