@@ -367,10 +367,8 @@ bye:
 
     Private Sub cmbTable_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTable.SelectedIndexChanged
         Dim intIndex As Short = cmbTable.GetIndex(eventSender)
-        Dim ret As Boolean
 
-        ret = テーブル項目設定(intIndex)
-        If ret = False Then MsgBox("テーブル項目の設定に失敗しました。")
+        If Not テーブル項目設定(intIndex) Then MsgBox("テーブル項目の設定に失敗しました。")
 
         sqlstr = ""
         SetSQL()
@@ -767,9 +765,7 @@ bye:
     End Sub
 
     Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
-        Dim txt As String
-        txt = e.Button.Text
-        Select Case txt
+        Select Case e.Button.Text
             Case "終了"
                 Me.Dispose()
             Case "接続"
