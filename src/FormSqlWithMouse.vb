@@ -429,12 +429,12 @@ bye:
         txtWhere.Focus()
     End Sub
 
-    Private Sub dbview_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+    Private Sub FormSqlWithMouse_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         lstSelect.Focus()
         PastePos = 1
     End Sub
 
-    Private Sub dbview_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FormSqlWithMouse_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         sv.cmbSqlHist.Items.Clear()
 
         cmbFF.Items.Add("すべて")
@@ -940,7 +940,7 @@ bye:
         MsgBox("更新できませんでした。", MsgBoxStyle.Exclamation)
     End Sub
 
-    Private Sub dbview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FormSqlWithMouse_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             ' KeyPreview is True, so Enter anywhere on the form runs the statement, even in the
             ' multiline WHERE box.
