@@ -105,7 +105,7 @@ Friend Class FormSqlWithMouse
         End Select
     End Sub
 
-    Sub CLearAllBackColor()
+    Sub ClearAllBackColor()
         lstSelect.BackColor = System.Drawing.Color.White
         txtWhere.BackColor = System.Drawing.Color.White
         lstGroup.BackColor = System.Drawing.Color.White
@@ -498,7 +498,7 @@ bye:
     End Sub
 
     Private Sub lstGroup_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstGroup.Enter
-        CLearAllBackColor()
+        ClearAllBackColor()
         SetBackColor(lstGroup)
         PastePos = 3
     End Sub
@@ -566,7 +566,7 @@ bye:
     End Sub
 
     Private Sub lstOrder_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstOrder.Enter
-        CLearAllBackColor()
+        ClearAllBackColor()
         SetBackColor(lstOrder)
         PastePos = 4
     End Sub
@@ -578,7 +578,7 @@ bye:
     End Sub
 
     Private Sub lstSelect_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstSelect.Enter
-        CLearAllBackColor()
+        ClearAllBackColor()
         SetBackColor(lstSelect)
         PastePos = 1
     End Sub
@@ -589,7 +589,7 @@ bye:
     End Sub
 
     Private Sub txtWhere_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtWhere.Enter
-        CLearAllBackColor()
+        ClearAllBackColor()
         SetBackColor(txtWhere)
         PastePos = 2
     End Sub
